@@ -1,0 +1,72 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Drives the program as a user would: each test runs on a thread of its own, so the program's
+' default forms are new; meanwhile a timer answers each message box, keeping its text, and hands
+' each other dialog to the test.
+Module UI
+    Public Texts As New List(Of String)
+    Public Answer As DialogResult
+    Public OnDialog As Action(Of Form)
+    Public ReadOnly Setting As String = Application.StartupPath & "/setting/"
+
+    Function Main() As F_メイン
+        Return GeopapaOfflineTile.My.MyProject.Forms.F_メイン
+    End Function
+
+    ' Starts the program's main form on a first start: no Setting.config, and XY.csv with these rows.
+    Function Start(ByVal csv As String) As F_メイン
+        Directory.CreateDirectory(Setting)
+        File.Delete(Setting & "Setting.config")
+        File.WriteAllText(Setting & "XY.csv", csv)
+        Main.Show()
+        Application.DoEvents()
+        Return Main()
+    End Function
+
+    Sub Run(ByVal body As Action)
+        Texts.Clear()
+        Answer = DialogResult.Yes
+        OnDialog = Nothing
+        Dim err As Exception = Nothing
+        Dim t As New Threading.Thread(
+            Sub()
+                Dim timer As New Timer With {.Interval = 100}
+                AddHandler timer.Tick, AddressOf Tick
+                timer.Start()
+                Try
+                    body()
+                Catch ex As Exception
+                    err = ex
+                End Try
+                timer.Dispose()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                    f.Dispose()
+                Next
+            End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If Not f.Visible OrElse Not f.Modal Then
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                Texts.Add(Peek(f, "msgbox_text"))
+                f.DialogResult = Answer
+            ElseIf OnDialog IsNot Nothing Then
+                OnDialog(f)
+            End If
+        Next
+    End Sub
+
+    ' Reads a private field or calls a protected method, as a user's mouse or keyboard would.
+    Function Peek(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        If args.Length = 0 Then Return target.GetType().GetField(name, flags).GetValue(target)
+        Return target.GetType().GetMethod(name, flags).Invoke(target, args)
+    End Function
+End Module
