@@ -604,14 +604,14 @@ Public Class F_メイン
             End If
 
             Dim XML_Path As String = Application.StartupPath & "\setting\Setting.config"
-            cmb_MinZoom.Text = sub_XML設定参照(XML_Path, "")
-            cmb_最小ズームレベル.Text = sub_XML設定参照(XML_Path, "")
-            cmb_最大ズームレベル.Text = sub_XML設定参照(XML_Path, "")
-            cmb_デフォズームレベル.Text = sub_XML設定参照(XML_Path, "")
-            txt_緯度.Text = sub_XML設定参照(XML_Path, "")
-            txt_経度.Text = sub_XML設定参照(XML_Path, "")
-            txt_名前.Text = sub_XML設定参照(XML_Path, "")
-            txt_保存フォルダ.Text = sub_XML設定参照(XML_Path, "")
+            cmb_MinZoom.Text = sub_XML設定参照(XML_Path, "ダウンロードzoom")
+            cmb_最小ズームレベル.Text = sub_XML設定参照(XML_Path, "minzoom")
+            cmb_最大ズームレベル.Text = sub_XML設定参照(XML_Path, "maxzoom")
+            cmb_デフォズームレベル.Text = sub_XML設定参照(XML_Path, "defaultzoom")
+            txt_緯度.Text = sub_XML設定参照(XML_Path, "緯度")
+            txt_経度.Text = sub_XML設定参照(XML_Path, "経度")
+            txt_名前.Text = sub_XML設定参照(XML_Path, "保存名")
+            txt_保存フォルダ.Text = sub_XML設定参照(XML_Path, "保存フォルダ")
 
             sub_CSV読み込み(Application.StartupPath & "\setting\XY.csv")
 

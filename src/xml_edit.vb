@@ -24,7 +24,7 @@ Public Class XML_Edit
         Do While z_Reader.Read()
             ' XMLデータの行数分ループする
 
-            If z_Reader.Name = xmlFieldName Then
+            If z_Reader.NodeType = XmlNodeType.Element And z_Reader.Name = xmlFieldName Then
                 ' テーブル名(S-JIS)とマッチした時の処理
                 z_Reader.Read()
                 ' An empty element keeps the previous value, and "" is returned when no element of
@@ -38,7 +38,6 @@ Public Class XML_Edit
                 End If
 
             End If
-            z_Reader.Read()
         Loop
         ' XMLファイルのクローズ
         z_Reader.Close()
