@@ -58,3 +58,49 @@ Public Class FormTests
             End Sub)
     End Sub
 End Class
+
+Public Class StartAndCloseTests
+    <Fact>
+    Sub FirstStart_CreatesSettingsFillsDefaultsAndLoadsTheGrid()
+        Run(Sub()
+                Dim m = Start("1,2" & vbCrLf & "3,4" & vbCrLf)
+                Assert.True(File.Exists(Setting & "Setting.config"))
+                Assert.StartsWith("GeopapaOfflineTile <Ver:", m.Text)
+                Assert.Equal({"10", "8", "17", "10", "保存する地図の名前", "C:\", "35.7", "139.8"}, Fields(m))
+                Assert.Equal(3, m.DG_XY.Rows.Count)
+                Assert.Equal("3", m.DG_XY.Item("col_X", 1).Value)
+                Assert.Equal("4", m.DG_XY.Item("col_Y", 1).Value)
+                Assert.Empty(Texts)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Close_YesSavesFieldsAndGrid_AnEmptyElementLosesNoOtherField()
+        Run(Sub()
+                Dim m = Start("1,2" & vbCrLf)
+                AddHandler m.FormClosing, Sub(s, e) e.Cancel = True
+                m.cmb_MinZoom.Text = "12"
+                m.txt_名前.Text = ""
+                m.txt_保存フォルダ.Text = "/tmp"
+                m.txt_経度.Text = "141.3"
+                m.DG_XY.Rows.Add("5", "6")
+                m.Close()
+                Assert.Equal({"現在の設定を保存しますか？"}, Texts)
+                Assert.Equal("1,2" & vbCrLf & "5,6" & vbCrLf, File.ReadAllText(Setting & "XY.csv"))
+                ' What .NET writes for a value saved empty (Mono puts a line break inside).
+                Dim sjis = Text.Encoding.GetEncoding("Shift_JIS")
+                Dim config = Text.RegularExpressions.Regex.Replace(File.ReadAllText(Setting & "Setting.config", sjis), "<保存名>\s*</保存名>", "<保存名></保存名>")
+                File.WriteAllText(Setting & "Setting.config", config, sjis)
+                m.Dispose()
+                Main.Show()
+                Application.DoEvents()
+                Assert.Equal({"12", "8", "17", "10", "", "/tmp", "35.7", "141.3"}, Fields(Main))
+                Assert.Equal(3, Main.DG_XY.Rows.Count)
+            End Sub)
+    End Sub
+
+    Private Function Fields(ByVal m As F_メイン) As String()
+        Return {m.cmb_MinZoom.Text, m.cmb_最小ズームレベル.Text, m.cmb_最大ズームレベル.Text, m.cmb_デフォズームレベル.Text,
+                m.txt_名前.Text, m.txt_保存フォルダ.Text, m.txt_緯度.Text, m.txt_経度.Text}
+    End Function
+End Class
