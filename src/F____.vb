@@ -387,12 +387,15 @@ Public Class F_メイン
                             End If
 
                         Next y
+                        minY = 0
                     Next x
+                    minX = 0
 
                     myダウンロード済みX = CInt(DG_XY.Item("col_X", i).Value)
                     myダウンロード済みY = CInt(DG_XY.Item("col_Y", i).Value)
 
                 Next i
+                min行番号 = 0
 
                 myMaxZoomLavel = zoomLevelArriay(z)
 
@@ -651,9 +654,11 @@ Public Class F_メイン
     End Sub
 
     Sub sub_PNGをJpegに変換(ByVal myFilePath As String)
-        Dim Img As New System.Drawing.Bitmap(myFilePath)
+        Dim Img As New System.Drawing.Bitmap(New MemoryStream(File.ReadAllBytes(myFilePath)))
         Dim myFilePath2 As String = myFilePath.Replace(".png", ".jpg")
-        Img.Save(myFilePath2, System.Drawing.Imaging.ImageFormat.Jpeg)
+        Dim myStream As Stream = File.Create(myFilePath2)
+        Img.Save(myStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+        myStream.Close()
         Img.Dispose()
     End Sub
 
