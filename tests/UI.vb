@@ -11,6 +11,47 @@ Module UI
     Public OnDialog As Action(Of Form)
     Public ReadOnly Setting As String = Application.StartupPath & "/setting/"
 
+    Public Folder As String
+    ' The tile-server stand-in on a free port of this machine, reached through a proxy as http_proxy would.
+    Public ReadOnly Server As String = Serve()
+
+    Private Function Serve() As String
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Dim t As New Threading.Thread(Sub() TileServer.TileServer.Serve(port)) With {.IsBackground = True}
+        t.Start()
+        Threading.Thread.Sleep(500)
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & port)
+        Return "http://127.0.0.1:" & port
+    End Function
+
+    ' F_メイン ready to download the grid's rows (at zoom 5) at the given levels from the stand-in,
+    ' as "その他の地理院地図", into a new folder under the name t.
+    Function Ready(ByVal csv As String, ParamArray levels() As Integer) As F_メイン
+        Dim m = Start(csv)
+        Folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        m.txt_名前.Text = "t"
+        m.txt_保存フォルダ.Text = Folder
+        m.cmb_MinZoom.Text = "5"
+        For Each n In levels
+            CType(m.GroupBox2.Controls("ck_" & n.ToString("00")), CheckBox).Checked = True
+        Next
+        OnDialog = Sub(d)
+                       CType(d, F_地理院地図アドレス入力).txt_アドレス.Text = Server & "/{z}/{x}/{y}.png"
+                       CType(d, F_地理院地図アドレス入力).Butt_OK.PerformClick()
+                   End Sub
+        m.rd_その他地理院地図.Checked = True
+        Return m
+    End Function
+
+    ' The files under Folder/t, as z/x/y.ext.
+    Function Tiles() As String()
+        If Not Directory.Exists(Folder & "/t") Then Return {}
+        Return Directory.GetFiles(Folder & "/t", "*", SearchOption.AllDirectories).Select(Function(f) f.Substring(Folder.Length + 3)).OrderBy(Function(f) f, StringComparer.Ordinal).ToArray()
+    End Function
+
     Function Main() As F_メイン
         Return GeopapaOfflineTile.My.MyProject.Forms.F_メイン
     End Function
