@@ -9,6 +9,60 @@ Public Class FormTests
                 s.Butt_閉じる.PerformClick()
                 Assert.True(Main.Visible)
                 Assert.False(s.Visible)
+                Dim app As New GeopapaOfflineTile.My.MyApplication()
+                Raise(app, "OnCreateMainForm")
+                Assert.Same(s, app.GetType().GetProperty("MainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(app))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Links_AreMarkedVisitedAndAskForTheirPage()
+        Run(Sub()
+                Dim s = GeopapaOfflineTile.My.MyProject.Forms.F_スタート
+                For Each link In {s.Link_利用規約, s.Link_コンテンツ利用}
+                    ' Under Mono no page can be opened: Process.Start throws.
+                    Dim ex = Record.Exception(Sub() Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0))))
+                    Assert.True(ex Is Nothing OrElse TypeOf ex.InnerException Is ComponentModel.Win32Exception)
+                    Assert.True(link.LinkVisited)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Browse_PutsTheChosenFolderIntoTheField()
+        Run(Sub()
+                Dim m = Start("")
+                m.fbd_フォルダ選択.SelectedPath = Path.GetTempPath().TrimEnd("/"c)
+                OnDialog = Sub(d) d.AcceptButton.PerformClick()
+                m.Butt_参照.PerformClick()
+                Assert.Equal(Path.GetTempPath().TrimEnd("/"c), m.txt_保存フォルダ.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Hover_ShowsThePreviewBesideTheSourcesAndLeavingHidesIt()
+        Run(Sub()
+                Dim m = Start("")
+                For Each p In {(m.rd_OSM_mapnik, m.pic_OSM_mapnik), (m.rd_OSM_Cycle, m.pic_OSM_Cycle), (m.rd_地理院地図, m.pic_地理院標準), (m.rd_地理院淡色, m.pic_地理院淡色)}
+                    Raise(p.Item1, "OnMouseHover", EventArgs.Empty)
+                    Assert.True(p.Item2.Visible)
+                    Assert.Equal({m.GroupBox3.Left - p.Item2.Width, m.GroupBox3.Top + p.Item1.Top}, {p.Item2.Left, p.Item2.Top})
+                    Assert.NotNull(p.Item2.BackgroundImage)
+                    Raise(p.Item1, "OnMouseLeave", EventArgs.Empty)
+                    Assert.False(p.Item2.Visible)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub NameField_LeavingWithFullWidthTextWarns()
+        Run(Sub()
+                Dim m = Start("")
+                m.txt_名前.Text = "map1"
+                Raise(m.txt_名前, "OnLostFocus", EventArgs.Empty)
+                m.txt_名前.Text = "地図"
+                Raise(m.txt_名前, "OnLostFocus", EventArgs.Empty)
+                Assert.Equal({"名前に全角文字は使用できません"}, Texts)
             End Sub)
     End Sub
 

@@ -96,7 +96,7 @@ Module UI
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If Not f.Visible OrElse Not f.Modal Then
             ElseIf f.GetType().Name = "MessageBoxForm" Then
-                Texts.Add(Peek(f, "msgbox_text"))
+                Texts.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = Answer
             ElseIf OnDialog IsNot Nothing Then
                 OnDialog(f)
@@ -104,10 +104,8 @@ Module UI
         Next
     End Sub
 
-    ' Reads a private field or calls a protected method, as a user's mouse or keyboard would.
-    Function Peek(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        If args.Length = 0 Then Return target.GetType().GetField(name, flags).GetValue(target)
-        Return target.GetType().GetMethod(name, flags).Invoke(target, args)
+    ' Calls a protected method of a control, as the user's mouse or keyboard would.
+    Function Raise(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Function
 End Module
