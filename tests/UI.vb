@@ -3,15 +3,14 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Drives the program as a user would: each test runs on a thread of its own, so the program's
-' default forms are new; meanwhile a timer answers each message box, keeping its text, and hands
+' default forms are new; meanwhile a timer answers each message box with Yes (or OK), keeping its text, and hands
 ' each other dialog to the test.
 Module UI
     Public Texts As New List(Of String)
-    Public Answer As DialogResult
     Public OnDialog As Action(Of Form)
     Public ReadOnly Setting As String = Application.StartupPath & "/setting/"
-
     Public Folder As String
+
     ' The tile-server stand-in on a free port of this machine, reached through a proxy as http_proxy would.
     Public ReadOnly Server As String = Serve()
 
@@ -68,7 +67,6 @@ Module UI
 
     Sub Run(ByVal body As Action)
         Texts.Clear()
-        Answer = DialogResult.Yes
         OnDialog = Nothing
         Dim err As Exception = Nothing
         Dim t As New Threading.Thread(
@@ -97,7 +95,7 @@ Module UI
             If Not f.Visible OrElse Not f.Modal Then
             ElseIf f.GetType().Name = "MessageBoxForm" Then
                 Texts.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                f.DialogResult = Answer
+                f.DialogResult = DialogResult.Yes
             ElseIf OnDialog IsNot Nothing Then
                 OnDialog(f)
             End If
