@@ -3,8 +3,8 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Drives the program as a user would: each test runs on a thread of its own, so the program's
-' default forms are new; meanwhile a timer answers each message box with Yes (or OK), keeping its text, and hands
-' each other dialog to the test.
+' default forms are new; meanwhile a timer answers each message box with Yes (or OK), keeping its
+' text, and hands each other dialog to the test.
 Module UI
     Public Texts As New List(Of String)
     Public OnDialog As Action(Of Form)
