@@ -420,19 +420,19 @@ Public Class F_メイン
             End If
             mySw.WriteLine("defaultzoom=" & cmb_デフォズームレベル.Text)
             If rd_OSM_mapnik.Checked = True Then
-                mySw.WriteLine("mbtiles=mbtiles=defaulttiles/_mapnik.mbtiles")
+                mySw.WriteLine("mbtiles=defaulttiles/_mapnik.mbtiles")
                 mySw.WriteLine("description=Mapnik - Openstreetmap Slippy Map Tileserver")
             ElseIf rd_OSM_Cycle.Checked = True Then
                 mySw.WriteLine("mbtiles=defaulttiles/_opencycle.mbtiles")
                 mySw.WriteLine("description=OpenCycleMap - Cycle Routes")
             ElseIf rd_地理院地図.Checked = True Then
-                mySw.WriteLine("mbtiles=mbtiles=defaulttiles/_chiriin.mbtiles")
+                mySw.WriteLine("mbtiles=defaulttiles/_chiriin.mbtiles")
                 mySw.WriteLine("description=地理院地図 - 国土地理院")
             ElseIf rd_地理院淡色.Checked = True Then
-                mySw.WriteLine("mbtiles=mbtiles=defaulttiles/_chiriin.mbtiles")
+                mySw.WriteLine("mbtiles=defaulttiles/_chiriin.mbtiles")
                 mySw.WriteLine("description=地理院地図 - 国土地理院")
             ElseIf rd_その他地理院地図.Checked = True Then
-                mySw.WriteLine("mbtiles=mbtiles=defaulttiles/_chiriin.mbtiles")
+                mySw.WriteLine("mbtiles=defaulttiles/_chiriin.mbtiles")
                 mySw.WriteLine("description=地理院地図 - 国土地理院")
             End If
             mySw.Close()
