@@ -403,7 +403,7 @@ Public Class F_メイン
 
             'mapurlファイルを作成する
             mySw = New StreamWriter(txt_保存フォルダ.Text & "\" & txt_名前.Text & ".mapurl", False, System.Text.Encoding.GetEncoding("shift_jis")) ' Shift JISで書き込む
-            If ck_Jpeg変換.Checked Then
+            If ck_Jpeg変換.Checked Or strExt = ".jpg" Then
                 mySw.WriteLine("url=" & txt_名前.Text & "/ZZZ/XXX/YYY.jpg")
             Else
                 mySw.WriteLine("url=" & txt_名前.Text & "/ZZZ/XXX/YYY.png")
@@ -413,7 +413,7 @@ Public Class F_メイン
             mySw.WriteLine("maxzoom=" & cmb_最大ズームレベル.Text)
             mySw.WriteLine("center=" & txt_経度.Text & " " & txt_緯度.Text)
             mySw.WriteLine("type=google")
-            If ck_Jpeg変換.Checked Then
+            If ck_Jpeg変換.Checked Or strExt = ".jpg" Then
                 mySw.WriteLine("format=jpg")
             Else
                 mySw.WriteLine("format=png")

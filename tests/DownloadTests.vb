@@ -47,6 +47,12 @@ Public Class DownloadTests
                 Assert.Equal({&HFF, &HD8}, File.ReadAllBytes(Folder & "/t/6/3/5.jpg").Take(2).Select(Function(b) CInt(b)))
                 Dim mapurl = File.ReadAllLines(Folder & "/t.mapurl")
                 Assert.Equal({"url=t/ZZZ/XXX/YYY.jpg", "format=jpg"}, {mapurl(0), mapurl(5)})
+                ' Tiles that come as Jpeg are named so too, without the conversion.
+                m.ck_Jpeg変換.Checked = False
+                m.txt_地理院地図アドレス.Text = Server & "/{z}/{x}/{y}.jpg"
+                m.Butt_ダウンロード開始.PerformClick()
+                mapurl = File.ReadAllLines(Folder & "/t.mapurl")
+                Assert.Equal({"url=t/ZZZ/XXX/YYY.jpg", "format=jpg"}, {mapurl(0), mapurl(5)})
             End Sub)
     End Sub
 
