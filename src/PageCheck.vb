@@ -56,8 +56,8 @@ Class PageCheck
         Dim statusCode As HttpStatusCode = GetStatusCode(url)
         '見つかったかどうかを確認
         Dim iStatusCode As Integer = statusCode
-        ' Codes 400 and above, client and server errors, are reported as missing.
-        If 400 <= iStatusCode Then
+        ' Codes 400 and above, client and server errors, and 0 (no response at all) are reported as missing.
+        If 400 <= iStatusCode Or iStatusCode = 0 Then
             Console.WriteLine("ページは存在しないようです：" & iStatusCode)
         Else
             Console.WriteLine("ページは存在します：" & iStatusCode)
