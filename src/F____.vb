@@ -655,7 +655,7 @@ Public Class F_メイン
 
     Sub sub_PNGをJpegに変換(ByVal myFilePath As String)
         Dim Img As New System.Drawing.Bitmap(New MemoryStream(File.ReadAllBytes(myFilePath)))
-        Dim myFilePath2 As String = myFilePath.Replace(".png", ".jpg")
+        Dim myFilePath2 As String = myFilePath.Substring(0, Len(myFilePath) - 4) & ".jpg"
         Dim myStream As Stream = File.Create(myFilePath2)
         Img.Save(myStream, System.Drawing.Imaging.ImageFormat.Jpeg)
         myStream.Close()
