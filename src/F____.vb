@@ -475,9 +475,10 @@ Public Class F_メイン
     End Sub
 
     Sub sub_CSV読み込み(ByVal strFileName As String)
+        Dim tfp As TextFieldParser = Nothing
         Try
             Dim myRowValue As New System.Collections.ArrayList()
-            Dim tfp As New TextFieldParser(strFileName, System.Text.Encoding.GetEncoding(932))
+            tfp = New TextFieldParser(strFileName, System.Text.Encoding.GetEncoding(932))
             tfp.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
             tfp.Delimiters = New String() {","}
             tfp.HasFieldsEnclosedInQuotes = True
@@ -500,6 +501,7 @@ Public Class F_メイン
             'ファイルを閉じる
             tfp.Close()
         Catch ex As Exception
+            If tfp IsNot Nothing Then tfp.Close()
             MessageBox.Show("エラー発生（sub_CSV読み込み）" & vbCr & ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
