@@ -159,7 +159,7 @@ Public Class F_メイン
             End If
 
             ProBer_01.Maximum = myArriayCount
-            ProBer_01.Value = 1
+            ProBer_01.Value = 0
             la_更新状況.Text = ""
             ProBer_01.Visible = True
 
