@@ -262,7 +262,6 @@ Public Class F_メイン
             Dim myY As Integer = 0
             Dim x As Integer
             Dim y As Integer
-            Dim myClient As WebClient = New WebClient
             Dim strExt As String = ""
             Dim mySw As StreamWriter
             Dim myLoopCount As Integer
@@ -477,7 +476,6 @@ Public Class F_メイン
     Sub sub_CSV読み込み(ByVal strFileName As String)
         Dim tfp As TextFieldParser = Nothing
         Try
-            Dim myRowValue As New System.Collections.ArrayList()
             tfp = New TextFieldParser(strFileName, System.Text.Encoding.GetEncoding(932))
             tfp.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
             tfp.Delimiters = New String() {","}
@@ -604,7 +602,7 @@ Public Class F_メイン
         Try
             If System.IO.File.Exists(Application.StartupPath & "\setting\Setting.config") Then
             Else
-                Dim myFolder As IO.DirectoryInfo = System.IO.Directory.CreateDirectory(Application.StartupPath & "\setting")
+                System.IO.Directory.CreateDirectory(Application.StartupPath & "\setting")
                 sub_xml設定ファイル作成(Application.StartupPath)
             End If
 
