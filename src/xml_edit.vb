@@ -12,15 +12,13 @@ Public Class XML_Edit
     Public Shared Function sub_XML設定参照(ByVal myFilePath As String, xmlFieldName As String) As String
         Dim z_Reader As XmlReader = Nothing
         Dim readerSettings As New XmlReaderSettings()
-        Dim D_Path As String
         Dim myDate As String
 
         myDate = ""
 
-        D_Path = myFilePath
         readerSettings.ProhibitDtd = False
         readerSettings.XmlResolver = Nothing
-        z_Reader = XmlReader.Create(D_Path, readerSettings)
+        z_Reader = XmlReader.Create(myFilePath, readerSettings)
         Do While z_Reader.Read()
             ' XMLデータの行数分ループする
 
