@@ -12,9 +12,9 @@ Public Class XML_Edit
     Public Shared Function sub_XML設定参照(ByVal myFilePath As String, xmlFieldName As String) As String
         Dim z_Reader As XmlReader = Nothing
         Dim readerSettings As New XmlReaderSettings()
-        Dim myDate As String
+        Dim myData As String
 
-        myDate = ""
+        myData = ""
 
         readerSettings.ProhibitDtd = False
         readerSettings.XmlResolver = Nothing
@@ -28,11 +28,11 @@ Public Class XML_Edit
                 ' An empty element keeps the previous value, and "" is returned when no element of
                 ' that name is found.
                 If z_Reader.Value <> "" Then
-                    myDate = z_Reader.Value
+                    myData = z_Reader.Value
                     ' Quotes are doubled so the value can sit inside a quoted string, e.g. a'b"c
                     ' becomes a''b""c. A later match overwrites an earlier one.
-                    If InStr(myDate, "'") <> 0 Then myDate = Replace(z_Reader.Value, "'", "''")
-                    If InStr(myDate, """") <> 0 Then myDate = Replace(myDate, """", """""")
+                    If InStr(myData, "'") <> 0 Then myData = Replace(z_Reader.Value, "'", "''")
+                    If InStr(myData, """") <> 0 Then myData = Replace(myData, """", """""")
                 End If
 
             End If
@@ -40,7 +40,7 @@ Public Class XML_Edit
         ' XMLファイルのクローズ
         z_Reader.Close()
         z_Reader = Nothing
-        Return myDate
+        Return myData
     End Function
 
     Public Shared Sub sub_xml設定ファイル作成(ByVal D_Path As String)
