@@ -529,7 +529,7 @@ Public Class F_メイン
                     End If
 
                 Next
-                mySw.Write(vbCr & vbLf)
+                mySw.Write(vbCrLf)
             Next
             mySw.Close()
         Catch ex As Exception
