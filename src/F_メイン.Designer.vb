@@ -76,7 +76,7 @@ Partial Class F_メイン
         Me.ck_05 = New System.Windows.Forms.CheckBox
         Me.Label5 = New System.Windows.Forms.Label
         Me.ck_Jpeg変換 = New System.Windows.Forms.CheckBox
-        Me.txt_最小ZooｍLevel = New System.Windows.Forms.TextBox
+        Me.txt_最小ZoomLevel = New System.Windows.Forms.TextBox
         Me.txt_最小行番号 = New System.Windows.Forms.TextBox
         Me.txt_最小X = New System.Windows.Forms.TextBox
         Me.txt_最小Y = New System.Windows.Forms.TextBox
@@ -607,14 +607,14 @@ Partial Class F_メイン
         Me.ck_Jpeg変換.Text = "Jpegに変換する"
         Me.ck_Jpeg変換.UseVisualStyleBackColor = True
         '
-        'txt_最小ZooｍLevel
+        'txt_最小ZoomLevel
         '
-        Me.txt_最小ZooｍLevel.BackColor = System.Drawing.Color.Yellow
-        Me.txt_最小ZooｍLevel.Location = New System.Drawing.Point(10, 514)
-        Me.txt_最小ZooｍLevel.Name = "txt_最小ZooｍLevel"
-        Me.txt_最小ZooｍLevel.Size = New System.Drawing.Size(33, 25)
-        Me.txt_最小ZooｍLevel.TabIndex = 29
-        Me.txt_最小ZooｍLevel.Visible = False
+        Me.txt_最小ZoomLevel.BackColor = System.Drawing.Color.Yellow
+        Me.txt_最小ZoomLevel.Location = New System.Drawing.Point(10, 514)
+        Me.txt_最小ZoomLevel.Name = "txt_最小ZoomLevel"
+        Me.txt_最小ZoomLevel.Size = New System.Drawing.Size(33, 25)
+        Me.txt_最小ZoomLevel.TabIndex = 29
+        Me.txt_最小ZoomLevel.Visible = False
         '
         'txt_最小行番号
         '
@@ -831,7 +831,7 @@ Partial Class F_メイン
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.txt_最小行番号)
-        Me.Controls.Add(Me.txt_最小ZooｍLevel)
+        Me.Controls.Add(Me.txt_最小ZoomLevel)
         Me.Controls.Add(Me.la_更新状況)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.ProBer_02)
@@ -922,7 +922,7 @@ Partial Class F_メイン
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents ck_Jpeg変換 As System.Windows.Forms.CheckBox
     Friend WithEvents ck_上書きしない As System.Windows.Forms.CheckBox
-    Friend WithEvents txt_最小ZooｍLevel As System.Windows.Forms.TextBox
+    Friend WithEvents txt_最小ZoomLevel As System.Windows.Forms.TextBox
     Friend WithEvents txt_最小行番号 As System.Windows.Forms.TextBox
     Friend WithEvents txt_最小X As System.Windows.Forms.TextBox
     Friend WithEvents txt_最小Y As System.Windows.Forms.TextBox

@@ -244,7 +244,7 @@ Public Class F_メイン
             Me.Refresh()
 
             'ダウンロード実行
-            sub_タイルダウンロード(CInt(txt_最小ZooｍLevel.Text), CInt(txt_最小行番号.Text), CInt(txt_最小X.Text), CInt(txt_最小Y.Text))
+            sub_タイルダウンロード(CInt(txt_最小ZoomLevel.Text), CInt(txt_最小行番号.Text), CInt(txt_最小X.Text), CInt(txt_最小Y.Text))
 
         Catch ex As Exception
             MessageBox.Show("エラー発生（Butt_ダウンロード再開_Click）" & vbCr & ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -273,7 +273,7 @@ Public Class F_メイン
                     ProBer_01.Value += 1
                 End If
                 ProBer_02.Value = 0
-                txt_最小ZooｍLevel.Text = CStr(z)
+                txt_最小ZoomLevel.Text = CStr(z)
 
                 'タイルをダウンロードするフォルダを作成する
                 Dim myDownloadPath As String = txt_保存フォルダ.Text & "\" & txt_名前.Text & "\" & zoomLevelArriay(z) & "\"
@@ -442,7 +442,7 @@ Public Class F_メイン
             MessageBox.Show("タイルを保存したフォルダと、mapurlファイルをAndroid端末の「maps」フォルダにコピーしてください。", "終了", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             '設定画面に戻す
-            txt_最小ZooｍLevel.Text = ""
+            txt_最小ZoomLevel.Text = ""
             txt_最小行番号.Text = ""
             txt_最小X.Text = ""
             txt_最小Y.Text = ""
